@@ -9,6 +9,10 @@ Public Class pract11
         objcon.Open()
     End Sub
 
+    Private Sub pract11_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        objcon.Close()
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim no As Integer = 0
         Label1.Text = "ลำดับ"

@@ -11,6 +11,9 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             Connection.Open()
         End Sub
+        Public Sub Close()
+            Connection.Close()
+        End Sub
     End Class
 
     Public Class OleDbCommand
